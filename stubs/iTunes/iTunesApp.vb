@@ -21,14 +21,16 @@ Public Class iTunesApp
         End Using
         Dim strArtworkFolder As String = Path.Combine(Path.GetDirectoryName(Path.GetFullPath(strLibraryPath)), "Album Artwork")
 
+        Dim library As Dictionary(Of String, XmlNode) = readDict(document.SelectSingleNode("/plist/dict"))
         Dim tracksById As New Dictionary(Of String, iTunesTrack)
-        For Each trackDict As XmlNode In readDict(document.SelectSingleNode("/plist/dict"))("Tracks").SelectNodes("dict")
+        For Each trackDict As XmlNode In library("Tracks").SelectNodes("dict")
             Dim values As Dictionary(Of String, XmlNode) = readDict(trackDict)
             Dim track As New iTunesTrack With {
                 .Name = text(values, "Name"), .Artist = text(values, "Artist"), .Album = text(values, "Album"),
                 .Kind = If(text(values, "Track Type") = "File", 1, 3)}
-            If text(values, "Location").StartsWith("file://localhost/") Then
-                Dim strFilePath As String = New Uri("file:///" & text(values, "Location").Substring(17)).LocalPath
+            Dim strLocation As String = text(values, "Location")
+            If strLocation.StartsWith("file://localhost/") Then
+                Dim strFilePath As String = New Uri("file:///" & strLocation.Substring(17)).LocalPath
                 If File.Exists(strFilePath) Then track.Location = strFilePath
             End If
             For Each strExtension As String In {".jpg", ".png"}
@@ -39,7 +41,7 @@ Public Class iTunesApp
             LibraryPlaylist.Tracks.Add(track)
         Next
 
-        For Each playlistDict As XmlNode In readDict(document.SelectSingleNode("/plist/dict"))("Playlists").SelectNodes("dict")
+        For Each playlistDict As XmlNode In library("Playlists").SelectNodes("dict")
             Dim values As Dictionary(Of String, XmlNode) = readDict(playlistDict)
             Dim playlist As New iTunesPlaylist With {.Name = text(values, "Name")}
             If values.ContainsKey("Playlist Items") Then

@@ -68,9 +68,8 @@ Public Class Main
         If (_txtBxWorkingFolder.TextLength > 0) AndAlso (System.IO.Directory.Exists(_txtBxWorkingFolder.Text)) Then
             _folderBrowserDialog.SelectedPath = _txtBxWorkingFolder.Text
         End If
-        ' The dialog result is not read. The text box always takes SelectedPath, so Cancel keeps
-        ' the preselected path, or whatever path this shared dialog held from its last use.
-        _folderBrowserDialog.ShowDialog()
+        ' Cancel leaves the text box, the setting and the folders as they were.
+        If _folderBrowserDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         _txtBxWorkingFolder.Text = _folderBrowserDialog.SelectedPath
         'Save settings
         My.Settings.strWorkFolderPath = _txtBxWorkingFolder.Text
@@ -155,9 +154,8 @@ Public Class Main
         If (_txtBxPlaylistOutputFolder.TextLength > 0) AndAlso (System.IO.Directory.Exists(_txtBxPlaylistOutputFolder.Text)) Then
             _folderBrowserDialog.SelectedPath = _txtBxPlaylistOutputFolder.Text
         End If
-        _folderBrowserDialog.ShowDialog()
-        ' As with the working folder, Cancel still writes SelectedPath into the text box and the
-        ' setting.
+        ' As with the working folder, Cancel leaves the text box and the setting as they were.
+        If _folderBrowserDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         _txtBxPlaylistOutputFolder.Text = _folderBrowserDialog.SelectedPath
         'Save settings
         My.Settings.strPlaylistOutputFolderPath = _txtBxPlaylistOutputFolder.Text
@@ -173,9 +171,8 @@ Public Class Main
         If (_txtBxSongOutputFolder.TextLength > 0) AndAlso (System.IO.Directory.Exists(_txtBxSongOutputFolder.Text)) Then
             _folderBrowserDialog.SelectedPath = _txtBxSongOutputFolder.Text
         End If
-        _folderBrowserDialog.ShowDialog()
-        ' As with the working folder, Cancel still writes SelectedPath into the text box and the
-        ' setting.
+        ' As with the working folder, Cancel leaves the text box and the setting as they were.
+        If _folderBrowserDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         _txtBxSongOutputFolder.Text = _folderBrowserDialog.SelectedPath
         'Save settings
         My.Settings.strSongOutputFolderPath = _txtBxSongOutputFolder.Text

@@ -17,6 +17,29 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub BrowseCancelKeepsEachFolder()
+        Dim library As New TestLibrary
+        Using form As New Main
+            form.Show()
+            ' The shared dialog still holds the path that another browse button took.
+            form._folderBrowserDialog.SelectedPath = library.newFolder("songs")
+            form._txtBxWorkingFolder.Text = library.filePath("work")
+            form._txtBxPlaylistOutputFolder.Text = ""
+            form._txtBxSongOutputFolder.Text = ""
+            Dim strSavedFolders As String() = {My.Settings.strWorkFolderPath, My.Settings.strPlaylistOutputFolderPath, My.Settings.strSongOutputFolderPath}
+            Using cancel As New System.Windows.Forms.Timer With {.Interval = 200, .Enabled = True}
+                AddHandler cancel.Tick, Sub() System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Where(Function(openForm) openForm IsNot form).ToList().ForEach(Sub(openForm) openForm.Close())
+                form._btnWorkingFolderBrowse.PerformClick()
+                form._btnPlaylistOutputFolderBrowse.PerformClick()
+                form._btnSongOutputFolderBrowse.PerformClick()
+            End Using
+            Assert.Equal({library.filePath("work"), "", ""}, {form._txtBxWorkingFolder.Text, form._txtBxPlaylistOutputFolder.Text, form._txtBxSongOutputFolder.Text})
+            Assert.Equal(strSavedFolders, {My.Settings.strWorkFolderPath, My.Settings.strPlaylistOutputFolderPath, My.Settings.strSongOutputFolderPath})
+        End Using
+        Assert.False(Directory.Exists(library.filePath("work")))
+    End Sub
+
+    <Fact>
     Public Sub CheckedPlaylistsAreRememberedAfterExport()
         Dim library As New TestLibrary
         Using form As New Main

@@ -56,7 +56,7 @@ Partial Class Main
         Me._lblPlaylistExportReplaceText = New System.Windows.Forms.Label
         Me._txtBxPlaylistExportReplaceText = New System.Windows.Forms.TextBox
         Me._lblExportSongsHeader = New System.Windows.Forms.Label
-        Me.Panel1 = New System.Windows.Forms.Panel
+        Me._pnlExportSongs = New System.Windows.Forms.Panel
         Me._lblSongPlaylistsToExport = New System.Windows.Forms.Label
         Me._btnExportSongs = New System.Windows.Forms.Button
         Me._chkLstBxSongPlaylistsToExport = New System.Windows.Forms.CheckedListBox
@@ -73,7 +73,7 @@ Partial Class Main
         Me._pnlGlobalSettings.SuspendLayout()
         Me._pnlExportPlaylists.SuspendLayout()
         Me._pnlStatus.SuspendLayout()
-        Me.Panel1.SuspendLayout()
+        Me._pnlExportSongs.SuspendLayout()
         Me.SuspendLayout()
         '
         '_lstBxStatus
@@ -396,25 +396,25 @@ Partial Class Main
         Me._lblExportSongsHeader.TabIndex = 14
         Me._lblExportSongsHeader.Text = "Export iTunes Songs"
         '
-        'Panel1
+        '_pnlExportSongs
         '
-        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel1.Controls.Add(Me._rdoBtnSongOutputNameOption3)
-        Me.Panel1.Controls.Add(Me._rdoBtnSongOutputNameOption2)
-        Me.Panel1.Controls.Add(Me._rdoBtnSongOutputNameOption1)
-        Me.Panel1.Controls.Add(Me._lblSongOutputFileNaming)
-        Me.Panel1.Controls.Add(Me._chkBxSongExportOverwrite)
-        Me.Panel1.Controls.Add(Me._lblSongPlaylistsToExport)
-        Me.Panel1.Controls.Add(Me._btnExportSongs)
-        Me.Panel1.Controls.Add(Me._chkLstBxSongPlaylistsToExport)
-        Me.Panel1.Controls.Add(Me._btnSongOutputFolderBrowse)
-        Me.Panel1.Controls.Add(Me._txtBxSongOutputFolder)
-        Me.Panel1.Controls.Add(Me._lblSongOutputFolder)
-        Me.Panel1.Controls.Add(Me._lblExportSongs)
-        Me.Panel1.Location = New System.Drawing.Point(4, 476)
-        Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(696, 205)
-        Me.Panel1.TabIndex = 13
+        Me._pnlExportSongs.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me._pnlExportSongs.Controls.Add(Me._rdoBtnSongOutputNameOption3)
+        Me._pnlExportSongs.Controls.Add(Me._rdoBtnSongOutputNameOption2)
+        Me._pnlExportSongs.Controls.Add(Me._rdoBtnSongOutputNameOption1)
+        Me._pnlExportSongs.Controls.Add(Me._lblSongOutputFileNaming)
+        Me._pnlExportSongs.Controls.Add(Me._chkBxSongExportOverwrite)
+        Me._pnlExportSongs.Controls.Add(Me._lblSongPlaylistsToExport)
+        Me._pnlExportSongs.Controls.Add(Me._btnExportSongs)
+        Me._pnlExportSongs.Controls.Add(Me._chkLstBxSongPlaylistsToExport)
+        Me._pnlExportSongs.Controls.Add(Me._btnSongOutputFolderBrowse)
+        Me._pnlExportSongs.Controls.Add(Me._txtBxSongOutputFolder)
+        Me._pnlExportSongs.Controls.Add(Me._lblSongOutputFolder)
+        Me._pnlExportSongs.Controls.Add(Me._lblExportSongs)
+        Me._pnlExportSongs.Location = New System.Drawing.Point(4, 476)
+        Me._pnlExportSongs.Name = "_pnlExportSongs"
+        Me._pnlExportSongs.Size = New System.Drawing.Size(696, 205)
+        Me._pnlExportSongs.TabIndex = 13
         '
         '_lblSongPlaylistsToExport
         '
@@ -538,7 +538,7 @@ Partial Class Main
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(704, 922)
         Me.Controls.Add(Me._lblExportSongsHeader)
-        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me._pnlExportSongs)
         Me.Controls.Add(Me._lblStatus)
         Me.Controls.Add(Me._pnlStatus)
         Me.Controls.Add(Me._lblExportPlaylistsHeader)
@@ -556,8 +556,8 @@ Partial Class Main
         Me._pnlExportPlaylists.ResumeLayout(False)
         Me._pnlExportPlaylists.PerformLayout()
         Me._pnlStatus.ResumeLayout(False)
-        Me.Panel1.ResumeLayout(False)
-        Me.Panel1.PerformLayout()
+        Me._pnlExportSongs.ResumeLayout(False)
+        Me._pnlExportSongs.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -596,7 +596,7 @@ Partial Class Main
     Friend WithEvents _txtBxPlaylistExportReplaceText As System.Windows.Forms.TextBox
     Friend WithEvents _lblPlaylistExportReplaceText As System.Windows.Forms.Label
     Friend WithEvents _lblExportSongsHeader As System.Windows.Forms.Label
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents _pnlExportSongs As System.Windows.Forms.Panel
     Friend WithEvents _lblSongPlaylistsToExport As System.Windows.Forms.Label
     Friend WithEvents _btnExportSongs As System.Windows.Forms.Button
     Friend WithEvents _chkLstBxSongPlaylistsToExport As System.Windows.Forms.CheckedListBox
